@@ -213,7 +213,7 @@ Public Class Form1
         End If
     End Sub
     Private Sub txttext_change(ByVal sender As Object, ByVal e As System.EventArgs)
-        sender.text = Replace(sender.text, "'", "")
+        sender.text = Replace(sender.text, "'", "") & ""
     End Sub
 
     Private Sub btn_close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_close.Click

@@ -58,7 +58,7 @@ Public Class editform
             txtaddress.Text = dr(4).ToString()
             txtcontact.Text = dr(5).ToString()
             txtreffered.Text = dr(6).ToString()
-            txtdate.Text = dr(7).ToString()
+            txtdate.Value = CDate(dr(7).ToString())
             txtremarks.Text = dr(8).ToString()
             txtmonth.Value = Val(dr(9).ToString())
             ' Show raises Load while temp_detail still holds its earlier contents; the grid is
@@ -332,7 +332,7 @@ Public Class editform
         End If
     End Sub
     Private Sub txtname_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtremarks.TextChanged, txtsex.TextChanged, txtcontact.TextChanged, txtreffered.TextChanged, txtname.TextChanged
-        sender.text = Replace(sender.text, "'", "")
+        sender.text = Replace(sender.text, "'", "") & ""
     End Sub
 
     Private Sub DataGridView1_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles DataGridView1.EditingControlShowing
@@ -350,7 +350,7 @@ Public Class editform
 
     End Sub
     Private Sub txttext_change(ByVal sender As Object, ByVal e As EventArgs)
-        sender.text = Replace(sender.text, "'", "")
+        sender.text = Replace(sender.text, "'", "") & ""
 
     End Sub
     Private Sub txtage_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtage.GotFocus
@@ -370,6 +370,6 @@ Public Class editform
 
     Private Sub txtaddress_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtaddress.TextChanged
 
-        sender.text = Replace(sender.text, "'", "")
+        sender.text = Replace(sender.text, "'", "") & ""
     End Sub
 End Class

@@ -329,7 +329,7 @@ Public Class reportform
     End Sub
     Private Sub txttext_change(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Every apostrophe is removed as it is typed, so stored results never contain one.
-        sender.text = Replace(sender.text, "'", "")
+        sender.text = Replace(sender.text, "'", "") & ""
     End Sub
     Private Sub txtname_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtname.KeyPress, txtreffered.KeyPress
         ' Digits are turned into Chr(0), which drops the key, so name and referred-by stay free of
@@ -339,7 +339,7 @@ Public Class reportform
         End If
     End Sub
     Private Sub txtname_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtname.TextChanged, txtreffered.TextChanged, txtsex.TextChanged, txtcontact.TextChanged, txtremarks.TextChanged
-        sender.text = Replace(sender.text, "'", "")
+        sender.text = Replace(sender.text, "'", "") & ""
     End Sub
     ''' <summary>
     ''' True only when this report has at least one temp_detail row with a non-empty reading.
@@ -371,7 +371,7 @@ Public Class reportform
     End Sub
 
     Private Sub txtaddress_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtaddress.TextChanged
-        sender.text = Replace(sender.text, "'", "")
+        sender.text = Replace(sender.text, "'", "") & ""
     End Sub
 
     Private Sub txtmonth_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtmonth.GotFocus

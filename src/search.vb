@@ -332,6 +332,6 @@ Public Class search
     Private Sub ComboBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.TextChanged, TextBox1.TextChanged, ComboBox2.TextChanged
         ' Single quotes are removed as they are typed from all three search inputs, so no search
         ' value carries one. sender is late-bound, so each control's own Text is rewritten.
-        sender.text = Replace(sender.text, "'", "")
+        sender.text = Replace(sender.text, "'", "") & ""
     End Sub
 End Class
