@@ -26,22 +26,22 @@ Namespace Global.System.Data.OleDb
     End Class
 
     Public Class OleDbParameter
-        Public Property ParameterName As String
         Public Property OleDbType As OleDbType?
         Public Property Value As Object
     End Class
 
+    ''' <summary>The parameters in the order they were added; Jet binds by position, so names are not kept.</summary>
     Public Class OleDbParameterCollection
         Inherits List(Of OleDbParameter)
 
         Public Function AddWithValue(ByVal parameterName As String, ByVal value As Object) As OleDbParameter
-            Dim parameter As New OleDbParameter With {.ParameterName = parameterName, .Value = value}
+            Dim parameter As New OleDbParameter With {.Value = value}
             Add(parameter)
             Return parameter
         End Function
 
         Public Overloads Function Add(ByVal parameterName As String, ByVal oleDbType As OleDbType) As OleDbParameter
-            Dim parameter As New OleDbParameter With {.ParameterName = parameterName, .OleDbType = oleDbType}
+            Dim parameter As New OleDbParameter With {.OleDbType = oleDbType}
             Add(parameter)
             Return parameter
         End Function

@@ -92,7 +92,7 @@ Public Class CategoryTests
     Private Shared Sub RightClick(ByVal form As Form1, ByVal row As Integer)
         Dim cell = form.DataGridView1.GetCellDisplayRectangle(1, row, False)
         Dim press As New MouseEventArgs(MouseButtons.Right, 1, cell.X + 5, cell.Y + 5, 0)
-        GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.DataGridView1, {press})
+        Raise(form.DataGridView1, "OnMouseDown", press)
     End Sub
 
     <Test()>

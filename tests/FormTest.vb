@@ -38,6 +38,11 @@ Public MustInherit Class FormTest
         Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) String.Join("/", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)))).ToList()
     End Function
 
+    ''' <summary>Raises a control's event as the mouse or the keyboard does, through its On... method.</summary>
+    Friend Shared Sub Raise(ByVal control As Control, ByVal method As String, ByVal e As EventArgs)
+        control.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {e})
+    End Sub
+
     ''' <summary>Types text into a grid cell as a user does, so the form sees the edit begin.</summary>
     Friend Shared Sub Type(ByVal grid As DataGridView, ByVal column As Integer, ByVal row As Integer, ByVal text As String)
         grid.CurrentCell = grid(column, row)

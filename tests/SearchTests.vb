@@ -25,11 +25,11 @@ Public Class SearchTests
         Assert.AreEqual({"2/SITA DEVI/28 yr 0 mnt./FEMALE/AGRA/88888/DR GUPTA/05/Dec/2026/", "1/RAM KUMAR/35 yr 4 mnt./MALE/DELHI/99999/DR SHARMA/01/Dec/2026/OK"}, Rows(form.DataGridView1))
 
         Dim cell = form.DataGridView1.GetCellDisplayRectangle(1, 1, False)
-        GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.DataGridView1, {New MouseEventArgs(MouseButtons.Left, 1, cell.X + 5, cell.Y + 5, 0)})
+        Raise(form.DataGridView1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, cell.X + 5, cell.Y + 5, 0))
         Assert.AreEqual({"BLOOD/HB/13/12-16", "/ESR/10/0-20", "SUGAR/FASTING/90/70-110"}, Rows(form.DataGridView2))
 
         form.DataGridView1.CurrentCell = form.DataGridView1(0, 0)
-        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.DataGridView1, {New KeyEventArgs(Keys.Enter)})
+        Raise(form.DataGridView1, "OnKeyDown", New KeyEventArgs(Keys.Enter))
         Assert.AreEqual({"BLOOD/HB/11/12-16"}, Rows(form.DataGridView2))
     End Sub
 
@@ -136,7 +136,7 @@ Public Class SearchTests
         Reports()
         Dim form = Open()
         form.DataGridView1.CurrentCell = form.DataGridView1(0, 0)
-        GetType(DataGridView).GetMethod("OnCellMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.DataGridView1, {New DataGridViewCellMouseEventArgs(0, 0, 1, 1, New MouseEventArgs(MouseButtons.Left, 2, 1, 1, 0))})
+        Raise(form.DataGridView1, "OnCellMouseDoubleClick", New DataGridViewCellMouseEventArgs(0, 0, 1, 1, New MouseEventArgs(MouseButtons.Left, 2, 1, 1, 0)))
         Dim edit = main.MdiChildren.OfType(Of editform).Single()
         Assert.AreEqual("SITA DEVI", edit.txtname.Text)
 
