@@ -144,4 +144,20 @@ Public Class SearchTests
         Assert.IsTrue(edit.IsDisposed)
         Assert.IsTrue(main.MdiChildren.OfType(Of search).Any(Function(f) f IsNot form AndAlso f.Visible))
     End Sub
+
+    <Test()>
+    Public Sub ANewReportSavesWhileAnEditHoldsItsReader()
+        Reports()
+        Dim form = Open()
+        form.btnedit.PerformClick()
+        main.TestReportToolStripMenuItem.PerformClick()
+        Dim report = LAB_work.My.MyProject.Forms.reportform
+        report.txtname.Text = "GITA"
+        report.txtsex.SelectedItem = "FEMALE"
+        Type(report.DataGridView1, 1, 0, "12")
+        report.Btnsave.PerformClick()
+
+        Assert.AreEqual({"Report saved successfully"}, Dialogs.Messages)
+        Assert.AreEqual({"GITA"}, Db.Run("select cust_name from report_master where reg_no=3"))
+    End Sub
 End Class
