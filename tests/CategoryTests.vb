@@ -7,10 +7,6 @@ Public Class CategoryTests
         Return LAB_work.My.MyProject.Forms.Form1
     End Function
 
-    Private Shared Function Tests(ByVal form As Form1) As IEnumerable(Of String)
-        Return form.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(1).Value) & "/" & CStr(r.Cells(2).Value))
-    End Function
-
     <Test()>
     Public Sub SavedCategoryIsListedAndShowsItsTests()
         Dim form = Open()
@@ -22,7 +18,7 @@ Public Class CategoryTests
         Assert.AreEqual({"BLOOD|HB|12-16|1", "BLOOD|WBC||1"}, Db.Run("select cat_name, test, nr, cat_order from category_details order by cd_id"))
         Assert.AreEqual({"BLOOD"}, form.cmbcat.Items)
         form.cmbcat.SelectedIndex = 0
-        Assert.AreEqual({"HB/12-16", "WBC/-"}, Tests(form))
+        Assert.AreEqual({"/HB/12-16", "/WBC/-"}, Rows(form.DataGridView1))
         Assert.IsEmpty(Dialogs.Messages)
     End Sub
 
@@ -67,7 +63,7 @@ Public Class CategoryTests
         Assert.AreEqual({"No category selected", "Are you sure you want to delete category", "Are you sure you want to delete category"}, Dialogs.Messages)
         Assert.IsEmpty(Db.Run("select * from category_details"))
         Assert.IsEmpty(form.cmbcat.Items)
-        Assert.IsEmpty(Tests(form))
+        Assert.IsEmpty(Rows(form.DataGridView1))
     End Sub
 
     <Test()>
@@ -77,11 +73,11 @@ Public Class CategoryTests
         form.DataGridView1.Rows.Add(Nothing, "ESR", "-")
         RightClick(form, 1)
         form.InsertToolStripMenuItem.PerformClick()
-        Assert.AreEqual({"HB/-", "/", "ESR/-"}, Tests(form))
+        Assert.AreEqual({"/HB/-", "//", "/ESR/-"}, Rows(form.DataGridView1))
 
         RightClick(form, 0)
         form.DELETEToolStripMenuItem.PerformClick()
-        Assert.AreEqual({"/", "ESR/-"}, Tests(form))
+        Assert.AreEqual({"//", "/ESR/-"}, Rows(form.DataGridView1))
 
         ' The new-entry row stays.
         RightClick(form, 2)

@@ -21,6 +21,18 @@ Public MustInherit Class FormTest
         Next
     End Sub
 
+    ''' <summary>The search window, opened from the main window's menu.</summary>
+    Friend Function OpenSearch() As search
+        main.SearchToolStripMenuItem.PerformClick()
+        Return LAB_work.My.MyProject.Forms.search
+    End Function
+
+    ''' <summary>A new test report, opened from the main window's menu.</summary>
+    Friend Function OpenReport() As reportform
+        main.TestReportToolStripMenuItem.PerformClick()
+        Return LAB_work.My.MyProject.Forms.reportform
+    End Function
+
     ''' <summary>Two categories: BLOOD with HB and ESR, then SUGAR with FASTING.</summary>
     Friend Shared Sub Categories()
         Db.Run("insert into category_details(cat_name,test,nr,cat_order) values('BLOOD','HB','12-16',1),('BLOOD','ESR','0-20',1),('SUGAR','FASTING','70-110',2)")

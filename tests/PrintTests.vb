@@ -11,11 +11,6 @@ Public Class PrintTests
         Return viewer.CrystalReportViewer1.ReportSource.ToString().Replace(vbCr, "").Split(CChar(vbLf))
     End Function
 
-    Private Function OpenSearch() As search
-        main.SearchToolStripMenuItem.PerformClick()
-        Return LAB_work.My.MyProject.Forms.search
-    End Function
-
     <Test()>
     Public Sub PrintShowsTheReportUnderTheCompanyLetterhead()
         Reports()
@@ -34,8 +29,7 @@ Public Class PrintTests
     <Test()>
     Public Sub SaveAndPrintShowTheNewAndTheEditedReport()
         Categories()
-        main.TestReportToolStripMenuItem.PerformClick()
-        Dim report = LAB_work.My.MyProject.Forms.reportform
+        Dim report = OpenReport()
         report.txtname.Text = "RAM"
         report.txtsex.SelectedItem = "MALE"
         Type(report.DataGridView1, 1, 0, "13")

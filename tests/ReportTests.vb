@@ -2,15 +2,10 @@
 Public Class ReportTests
     Inherits FormTest
 
-    Private Function Open() As reportform
-        main.TestReportToolStripMenuItem.PerformClick()
-        Return LAB_work.My.MyProject.Forms.reportform
-    End Function
-
     <Test()>
     Public Sub SavedReportKeepsTheResultsTypedUnderEachCategory()
         Categories()
-        Dim form = Open()
+        Dim form = OpenReport()
         Assert.AreEqual("1", form.lblregno.Text)
         Assert.AreEqual({"BLOOD", "SUGAR"}, form.ListBox1.Items)
         Type(form.DataGridView1, 1, 0, "13")
@@ -34,7 +29,7 @@ Public Class ReportTests
     <Test()>
     Public Sub SaveNeedsNameSexAndAResult()
         Categories()
-        Dim form = Open()
+        Dim form = OpenReport()
         form.Btnsave.PerformClick()
         form.txtname.Text = "RAM"
         form.Button1.PerformClick()
@@ -48,7 +43,7 @@ Public Class ReportTests
 
     <Test()>
     Public Sub WithoutCategoriesNoReportCanBeEntered()
-        Dim form = Open()
+        Dim form = OpenReport()
         Assert.AreEqual({"No Test configuration found. Can't update paitent without test configuration"}, Dialogs.Messages)
         Assert.IsFalse(form.SplitContainer1.Panel2.Enabled)
     End Sub
@@ -56,7 +51,7 @@ Public Class ReportTests
     <Test()>
     Public Sub CancelClearsTheReportThenCloseClosesIt()
         Categories()
-        Dim form = Open()
+        Dim form = OpenReport()
         form.txtname.Text = "RAM"
         Type(form.DataGridView1, 1, 0, "13")
         form.btnclear.PerformClick()

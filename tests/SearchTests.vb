@@ -2,11 +2,6 @@
 Public Class SearchTests
     Inherits FormTest
 
-    Private Function Open() As search
-        main.SearchToolStripMenuItem.PerformClick()
-        Return LAB_work.My.MyProject.Forms.search
-    End Function
-
     Private Shared Function Found(ByVal form As search) As List(Of String)
         Return Rows(form.DataGridView1).Select(Function(r) r.Split("/"c)(0)).ToList()
     End Function
@@ -21,7 +16,7 @@ Public Class SearchTests
     <Test()>
     Public Sub ListsReportsNewestFirstAndShowsTheResultsOfTheOneClicked()
         Reports()
-        Dim form = Open()
+        Dim form = OpenSearch()
         Assert.AreEqual({"2/SITA DEVI/28 yr 0 mnt./FEMALE/AGRA/88888/DR GUPTA/05/Dec/2026/", "1/RAM KUMAR/35 yr 4 mnt./MALE/DELHI/99999/DR SHARMA/01/Dec/2026/OK"}, Rows(form.DataGridView1))
 
         Dim cell = form.DataGridView1.GetCellDisplayRectangle(1, 1, False)
@@ -36,7 +31,7 @@ Public Class SearchTests
     <Test()>
     Public Sub FindsByNameAndByDateUntilRefreshed()
         Reports()
-        Dim form = Open()
+        Dim form = OpenSearch()
         Find(form, "Name", "ram")
         Assert.AreEqual({"1"}, Found(form))
         form.ComboBox1.SelectedItem = "Date"
@@ -51,7 +46,7 @@ Public Class SearchTests
     <Test()>
     Public Sub FindsByEveryOtherField()
         Reports()
-        Dim form = Open()
+        Dim form = OpenSearch()
         For Each search In {({"Report No.", "2", "2"}), ({"Age", "35", "1"}), ({"Address", "ag", "2"}), ({"Contact", "999", "1"}), ({"Reffered by", "dr g", "2"}), ({"Remarks", "o", "1"})}
             Find(form, search(0), search(1))
             Assert.AreEqual({search(2)}, Found(form), search(0))
@@ -65,7 +60,7 @@ Public Class SearchTests
     <Test()>
     Public Sub RejectsAnInvalidReportNoAgeOrSex()
         Reports()
-        Dim form = Open()
+        Dim form = OpenSearch()
         Find(form, "Report No.", "two")
         Find(form, "Age", "x")
         Find(form, "Age", "151")
@@ -79,7 +74,7 @@ Public Class SearchTests
     <Test()>
     Public Sub AddOpensANewReportWhoseCloseReturnsToSearch()
         Categories()
-        Dim form = Open()
+        Dim form = OpenSearch()
         form.btnadd.PerformClick()
         Dim report = main.MdiChildren.OfType(Of reportform).Single()
         Assert.AreEqual("CLOSE", report.btnclear.Text)
@@ -92,7 +87,7 @@ Public Class SearchTests
     <Test()>
     Public Sub DeleteAsksFirstThenRemovesTheReportAndItsResults()
         Reports()
-        Dim form = Open()
+        Dim form = OpenSearch()
         form.DataGridView1.CurrentCell = form.DataGridView1(0, 1)
         Dialogs.Answer = DialogResult.No
         form.btndelete.PerformClick()
@@ -108,7 +103,7 @@ Public Class SearchTests
     <Test()>
     Public Sub EditShowsTheReportAndSaveReplacesIt()
         Reports()
-        Dim form = Open()
+        Dim form = OpenSearch()
         form.DataGridView1.CurrentCell = form.DataGridView1(0, 1)
         form.btnedit.PerformClick()
         Dim edit = main.MdiChildren.OfType(Of editform).Single()
@@ -134,7 +129,7 @@ Public Class SearchTests
     <Test()>
     Public Sub DoubleClickOpensTheEditWhoseCloseReturnsToSearch()
         Reports()
-        Dim form = Open()
+        Dim form = OpenSearch()
         form.DataGridView1.CurrentCell = form.DataGridView1(0, 0)
         Raise(form.DataGridView1, "OnCellMouseDoubleClick", New DataGridViewCellMouseEventArgs(0, 0, 1, 1, New MouseEventArgs(MouseButtons.Left, 2, 1, 1, 0)))
         Dim edit = main.MdiChildren.OfType(Of editform).Single()
@@ -148,10 +143,9 @@ Public Class SearchTests
     <Test()>
     Public Sub ANewReportSavesWhileAnEditHoldsItsReader()
         Reports()
-        Dim form = Open()
+        Dim form = OpenSearch()
         form.btnedit.PerformClick()
-        main.TestReportToolStripMenuItem.PerformClick()
-        Dim report = LAB_work.My.MyProject.Forms.reportform
+        Dim report = OpenReport()
         report.txtname.Text = "GITA"
         report.txtsex.SelectedItem = "FEMALE"
         Type(report.DataGridView1, 1, 0, "12")
