@@ -36,6 +36,7 @@ Public Class PrintTests
         report.Button1.PerformClick()
         Dim lines = Shown()
         Assert.AreEqual("CLINICAL LABORATORY", lines(0))
+        Assert.AreEqual({report}, main.MdiChildren)
         Assert.IsTrue(lines.Any(Function(l) l.StartsWith("1 | 1 | RAM |") AndAlso l.Contains("| HB | 13 |")))
 
         Dim form = OpenSearch()

@@ -77,11 +77,12 @@ Public Class SearchTests
         Dim form = OpenSearch()
         form.btnadd.PerformClick()
         Dim report = main.MdiChildren.OfType(Of reportform).Single()
+        Assert.AreEqual({report}, main.MdiChildren)
         Assert.AreEqual("CLOSE", report.btnclear.Text)
 
         report.btnclear.PerformClick()
         Assert.IsTrue(report.IsDisposed)
-        Assert.IsTrue(main.MdiChildren.OfType(Of search).Any(Function(f) f IsNot form AndAlso f.Visible))
+        Assert.IsTrue(DirectCast(main.MdiChildren.Single(), search).Visible)
     End Sub
 
     <Test()>
@@ -107,6 +108,7 @@ Public Class SearchTests
         form.DataGridView1.CurrentCell = form.DataGridView1(0, 1)
         form.btnedit.PerformClick()
         Dim edit = main.MdiChildren.OfType(Of editform).Single()
+        Assert.AreEqual({edit}, main.MdiChildren)
         Assert.AreEqual("RAM KUMAR", edit.txtname.Text)
         Assert.AreEqual(35, edit.txtage.Value)
         Assert.AreEqual("MALE", edit.txtsex.Text)
@@ -134,10 +136,12 @@ Public Class SearchTests
         Raise(form.DataGridView1, "OnCellMouseDoubleClick", New DataGridViewCellMouseEventArgs(0, 0, 1, 1, New MouseEventArgs(MouseButtons.Left, 2, 1, 1, 0)))
         Dim edit = main.MdiChildren.OfType(Of editform).Single()
         Assert.AreEqual("SITA DEVI", edit.txtname.Text)
+        Assert.IsTrue(form.IsDisposed)
 
         edit.btnclear.PerformClick()
         Assert.IsTrue(edit.IsDisposed)
-        Assert.IsTrue(main.MdiChildren.OfType(Of search).Any(Function(f) f IsNot form AndAlso f.Visible))
+        Dim fresh = DirectCast(main.MdiChildren.Single(), search)
+        Assert.AreEqual({"2", "1"}, Found(fresh))
     End Sub
 
     <Test()>
