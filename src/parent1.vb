@@ -3,17 +3,15 @@
 ''' the search window as its children.
 ''' </summary>
 Public Class parent1
-    Private activeChild As Form
-
     ''' <summary>
     ''' Each child closes itself in its Leave handler when another child is activated. Mono raises no
-    ''' Leave then, so the child that was active before is closed here; one already closed is left.
+    ''' Leave then, so the child that was active before is closed here.
     ''' </summary>
     Private Sub parent1_MdiChildActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MdiChildActivate
         If ActiveMdiChild Is Nothing Then Exit Sub
-        Dim leftChild As Form = activeChild
-        activeChild = ActiveMdiChild
-        If leftChild IsNot Nothing AndAlso leftChild IsNot activeChild AndAlso Not leftChild.IsDisposed Then leftChild.Close()
+        For Each child As Form In MdiChildren
+            If child IsNot ActiveMdiChild Then child.Close()
+        Next
     End Sub
 
     Private Sub CategoryMasterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CategoryMasterToolStripMenuItem.Click
