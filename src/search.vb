@@ -301,6 +301,9 @@ Public Class search
         ElseIf ComboBox1.Text = "Remarks" Then
             st = "SELECT report_master.[reg_no], report_master.[cust_name], report_master.[age], report_master.[sex], report_master.[address], report_master.[contact], report_master.[refferedby], report_master.[r_date],  report_master.[remarks],report_master.[agemonth] FROM report_master where remarks LIKE ? order by reg_no desc"
             value = TextBox1.Text + "%"
+        Else
+            MsgBox("Search field not specified")
+            Exit Sub
         End If
 
         fill_patent(st, value)

@@ -80,6 +80,9 @@ Public Class searchoption
         ElseIf ComboBox1.Text = "Remarks" Then
             str = "SELECT report_master.[reg_no], report_master.[cust_name], report_master.[age], report_master.[sex], report_master.[address], report_master.[contact], report_master.[refferedby], report_master.[r_date],  report_master.[remarks] FROM report_master where remarks LIKE '" & TextBox1.Text.Replace("'", "''") & "%' order by reg_no desc"
 
+        Else
+            MsgBox("Search field not specified")
+            Exit Sub
         End If
 
         ' Every branch selects the same nine columns in the same order and sorts by reg_no

@@ -58,16 +58,21 @@ Public Class SearchTests
     End Sub
 
     <Test()>
-    Public Sub RejectsAnInvalidReportNoAgeOrSex()
+    Public Sub RejectsNoFieldOrAnInvalidReportNoAgeOrSex()
         Reports()
         Dim form = OpenSearch()
+        form.btnsearch.PerformClick()
+        form.Button1.PerformClick()
         Find(form, "Report No.", "two")
         Find(form, "Age", "x")
         Find(form, "Age", "151")
         form.ComboBox1.SelectedItem = "Sex"
         form.Button1.PerformClick()
+        Dim options As New searchoption
+        options.Show()
+        options.Button1.PerformClick()
 
-        Assert.AreEqual({"Invalid report No.", "Invalid age", "Invalid age", "Invalid sex"}, Dialogs.Messages)
+        Assert.AreEqual({"Search field not specified", "Invalid report No.", "Invalid age", "Invalid age", "Invalid sex", "Search field not specified"}, Dialogs.Messages)
         Assert.AreEqual({"2", "1"}, Found(form))
     End Sub
 
