@@ -22,7 +22,7 @@ Public Class search
     Private Sub search_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
-        ' Any failure while opening or loading is swallowed, leaving an empty grid.
+        ' Any failure while opening or loading is shown, and the grid keeps what was loaded.
         Try
             Dim server As String = "provider=microsoft.jet.oledb.4.0;data source=" + Application.StartupPath + "\labdatabase.mdb; jet oledb:database password='DB_PASSWORD_PLACEHOLDER';"
             con = New OleDbConnection(server)
@@ -35,7 +35,7 @@ Public Class search
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
