@@ -13,6 +13,9 @@ Public Class Form1
     Private Sub Form1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
         Me.Close()
     End Sub
+    Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        con.Close()
+    End Sub
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
@@ -38,6 +41,7 @@ Public Class Form1
         While dr.Read
             cmbcat.Items.Add(dr(0).ToString)
         End While
+        dr.Close()
 
         ' Gives one more than the highest order, e.g. orders 1 to 4 give 5; with no rows MAX is
         ' null, which reads back as "" and falls to 1.
@@ -164,6 +168,7 @@ Public Class Form1
         While dr.Read
             DataGridView1.Rows.Add()
         End While
+        dr.Close()
 
         Dim i As Integer
         cmd = New OleDbCommand(str, con)
@@ -178,6 +183,7 @@ Public Class Form1
             End If
             i += 1
         End While
+        dr.Close()
 
     End Sub
     Private Sub cmbcat_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbcat.TextChanged

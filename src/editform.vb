@@ -12,6 +12,9 @@ Public Class editform
     Private Sub editform_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
         Me.Close()
     End Sub
+    Private Sub editform_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        con.Close()
+    End Sub
     ''' <summary>
     ''' This handler runs from the Me.Show() call in filldetail, which has already opened con;
     ''' showing the form any other way leaves con unset when bindsource uses it.
@@ -40,11 +43,12 @@ Public Class editform
         Do While (dr.Read())
             ListBox1.Items.Add(dr(0).ToString())
         Loop
+        dr.Close()
     End Sub
     Public f As Boolean = False
  
     Public Sub filldetail(ByVal qry As String)
-        ' The connection stays open for the life of the form and is shared by every query below.
+        ' The connection stays open until the form closes and is shared by every query below.
         Dim st As String = "provider=microsoft.jet.oledb.4.0;data source=" + Application.StartupPath + "\labdatabase.mdb; jet oledb:database password='DB_PASSWORD_PLACEHOLDER';"
         con = New OleDbConnection(st)
         con.Open()
@@ -61,6 +65,7 @@ Public Class editform
             txtdate.Value = CDate(dr(7).ToString())
             txtremarks.Text = dr(8).ToString()
             txtmonth.Value = Val(dr(9).ToString())
+            dr.Close()
             ' Show raises Load while temp_detail still holds its earlier contents; the grid is
             ' loaded again after fill_temp and bindsource below, which reselect the first
             ' category.
@@ -100,6 +105,7 @@ Public Class editform
             cmd.Parameters.AddWithValue("@nr", dr(3).ToString())
             cmd.ExecuteNonQuery()
         Loop
+        dr.Close()
 
 
     End Sub
@@ -135,6 +141,7 @@ Public Class editform
         Do While (dr.Read)
             DataGridView1.Rows.Add()
         Loop
+        dr.Close()
         cmd = New OleDbCommand(qry, con)
         cmd.Parameters.AddWithValue("@cat_name", ListBox1.Items(ListBox1.SelectedIndex))
         dr = cmd.ExecuteReader()
@@ -145,6 +152,7 @@ Public Class editform
             DataGridView1.Item(3, i).Value = Val(dr(3).ToString())
             i = i + 1
         Loop
+        dr.Close()
         ' If okwork found no results for a category, it leaves that category with no rows in
         ' temp_detail. In that case the tests are loaded from category_details, with the RESULT
         ' column left empty.
@@ -159,6 +167,7 @@ Public Class editform
             Do While (dr.Read)
                 DataGridView1.Rows.Add()
             Loop
+            dr.Close()
             cmd = New OleDbCommand(qry, con)
             cmd.Parameters.AddWithValue("@cat_name", ListBox1.Items(ListBox1.SelectedIndex))
             dr = cmd.ExecuteReader()
@@ -168,6 +177,7 @@ Public Class editform
                 DataGridView1.Item(3, i).Value = dr(2).ToString()
                 i = i + 1
             Loop
+            dr.Close()
         End If
         ' flag is set after every load, so the next category switch or save always rewrites this
         ' category, edited or not.
@@ -216,6 +226,7 @@ Public Class editform
 
                     c = Val(dr(0).ToString())
                 End If
+                dr.Close()
                 qry = "insert into temp_detail(reg_no,cat_name,test,reading,nr,cat_order,cd_id) values(" & Val(lblregno.Text) & ",?,?,?,?," & c & "," & Val(DataGridView1.Item(3, 0).Value) & ")"
                 cmd = New OleDbCommand(qry, con)
                 cmd.Parameters.AddWithValue("@cat_name", ListBox1.Items(lid))

@@ -14,6 +14,9 @@ Public Class reportform
     Private Sub reportform_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Leave
         Me.Close()
     End Sub
+    Private Sub reportform_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        con.Close()
+    End Sub
     Private Sub reportform_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Dim t As String = "provider=microsoft.jet.oledb.4.0;" _
@@ -56,6 +59,7 @@ Public Class reportform
         Do While dr.Read
             Me.ListBox1.Items.Add(dr(0).ToString)
         Loop
+        dr.Close()
         'create new reg no
         t = ("select max(reg_no)+1 from report_master")
         cmd = New OleDbCommand(t, con)
@@ -100,6 +104,7 @@ Public Class reportform
             Do While dr.Read
                 Me.DataGridView1.Rows.Add()
             Loop
+            dr.Close()
             cmd = New OleDbCommand(s, con)
             cmd.Parameters.AddWithValue("?", Convert.ToString(ListBox1.Items.Item(ListBox1.SelectedIndex)))
             dr = cmd.ExecuteReader
@@ -110,6 +115,7 @@ Public Class reportform
                 Me.DataGridView1.Item(3, i).Value = Val(dr(3).ToString)
                 i += 1
             Loop
+            dr.Close()
             ' The rows were just read from temp_detail, and okwork deletes them before rewriting,
             ' so flag must be set for them to be written back when another category is picked.
             flag = True
@@ -123,6 +129,7 @@ Public Class reportform
             Do While dr.Read
                 Me.DataGridView1.Rows.Add()
             Loop
+            dr.Close()
             cmd = New OleDbCommand(s, con)
             cmd.Parameters.AddWithValue("?", Convert.ToString(ListBox1.Items.Item(ListBox1.SelectedIndex)))
             dr = cmd.ExecuteReader
@@ -132,6 +139,7 @@ Public Class reportform
                 Me.DataGridView1.Item(3, i).Value = dr(2).ToString
                 i += 1
             Loop
+            dr.Close()
             flag = False
         End If
         ' lid must be updated only after the reload, because okwork uses it to name the category
@@ -173,6 +181,7 @@ Public Class reportform
             cmd.Parameters.AddWithValue("?", Convert.ToString(Me.ListBox1.Items.Item(lid)))
             dr = cmd.ExecuteReader
             If dr.Read Then Init = Val(dr(0).ToString)
+            dr.Close()
             s = "insert into temp_detail(reg_no,cat_name,test,reading,nr,cat_order,cd_id) values(" & Val(lblregno.Text) & ",?,?,?,?," & Init & "," & Val(Me.DataGridView1.Item(3, 0).Value) & ")"
             cmd = New OleDbCommand(s, con)
             cmd.Parameters.AddWithValue("?", Convert.ToString(Me.ListBox1.Items.Item(lid)))

@@ -80,6 +80,8 @@ Public Class reportviewer
             Me.Focus()
         Catch ex As Exception
             MsgBox("Either a required field is not specified")
+        Finally
+            If con IsNot Nothing Then con.Close()
         End Try
 
     End Sub

@@ -19,6 +19,10 @@ Public Class search
         Me.Close()
     End Sub
 
+    Private Sub search_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        con.Close()
+    End Sub
+
     Private Sub search_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
@@ -60,6 +64,7 @@ Public Class search
         While dr.Read
             DataGridView1.Rows.Add()
         End While
+        dr.Close()
         cmd = New OleDbCommand(str, con)
         If value IsNot Nothing Then cmd.Parameters.AddWithValue("?", value)
         dr = cmd.ExecuteReader
@@ -80,6 +85,7 @@ Public Class search
             DataGridView1.Item(8, i).Value = dr.Item(8).ToString
             i = i + 1
         End While
+        dr.Close()
     End Sub
     ''' <summary>
     ''' Fills the detail grid from a query whose columns are cat_name, test, reading and nr, in that
@@ -94,6 +100,7 @@ Public Class search
         While dr.Read
             DataGridView2.Rows.Add()
         End While
+        dr.Close()
 
         cmd = New OleDbCommand(str, con)
         dr = cmd.ExecuteReader
@@ -114,6 +121,7 @@ Public Class search
             DataGridView2.Item(3, i).Value = m
             i = i + 1
         End While
+        dr.Close()
     End Sub
 
     Private Sub DataGridView1_CellMouseDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridView1.CellMouseDoubleClick

@@ -23,6 +23,10 @@ Namespace Global.System.Data.OleDb
         Public Sub Open()
             Connection.Open()
         End Sub
+
+        Public Sub Close()
+            Connection.Close()
+        End Sub
     End Class
 
     Public Class OleDbParameter
@@ -126,6 +130,11 @@ Namespace Global.System.Data.OleDb
             current += 1
             Return current < rows.Count
         End Function
+
+        ''' <summary>Lets the rows go; Read gives False from then on.</summary>
+        Public Sub Close()
+            rows.Clear()
+        End Sub
 
         Default Public ReadOnly Property Item(ByVal ordinal As Integer) As Object
             Get
