@@ -215,6 +215,7 @@ Public Class Form1
         ' characters.
         If DataGridView1.CurrentCell.ColumnIndex = 1 Or DataGridView1.CurrentCell.ColumnIndex = 2 Or DataGridView1.CurrentCell.ColumnIndex = 3 Or DataGridView1.CurrentCell.ColumnIndex = 7 Or DataGridView1.CurrentCell.ColumnIndex = 8 Or DataGridView1.CurrentCell.ColumnIndex = 9 Or DataGridView1.CurrentCell.ColumnIndex = 10 Or DataGridView1.CurrentCell.ColumnIndex = 12 Or DataGridView1.CurrentCell.ColumnIndex = 13 Then
             CType(e.Control, TextBox).MaxLength = 100
+            RemoveHandler CType(e.Control, TextBox).TextChanged, AddressOf txttext_change
             AddHandler CType(e.Control, TextBox).TextChanged, AddressOf txttext_change
         End If
     End Sub

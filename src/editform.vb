@@ -355,6 +355,7 @@ Public Class editform
 
             Dim tb As TextBox = CType(e.Control, TextBox)
             tb.MaxLength = 100
+            RemoveHandler tb.TextChanged, AddressOf txttext_change
             AddHandler tb.TextChanged, AddressOf txttext_change
 
         End If

@@ -333,6 +333,7 @@ Public Class reportform
             Dim ctx As System.Windows.Forms.TextBox
             ctx = e.Control
             ctx.MaxLength = 100
+            RemoveHandler ctx.TextChanged, AddressOf txttext_change
             AddHandler ctx.TextChanged, AddressOf txttext_change
         End If
     End Sub
