@@ -372,8 +372,8 @@ Public Class editform
 
     Private Sub txtaddress_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtaddress.KeyPress
         ' This check uses the text as it was before the key. Once there are more than four lines,
-        ' every further key is dropped.
-        If txtaddress.Lines.Length > 4 Then
+        ' every further key but backspace is dropped.
+        If txtaddress.Lines.Length > 4 And e.KeyChar <> ControlChars.Back Then
             e.KeyChar = ""
             MsgBox("Address can't be of more then 4 lines")
         End If

@@ -372,9 +372,9 @@ Public Class reportform
     End Sub
 
     Private Sub txtaddress_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtaddress.KeyPress
-        ' Lines are counted before the key is applied, so input is blocked only once a fifth line
-        ' already exists.
-        If Me.txtaddress.Lines.Length > 4 Then
+        ' Lines are counted before the key is applied, so input other than backspace is blocked
+        ' only once a fifth line already exists.
+        If Me.txtaddress.Lines.Length > 4 And e.KeyChar <> ControlChars.Back Then
             e.KeyChar = Chr(0)
             MsgBox("Address can't be of more then 4 lines")
         End If
