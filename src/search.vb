@@ -332,7 +332,7 @@ Public Class search
             ComboBox2.Focus()
         Else
             ComboBox2.Visible = False
-            TextBox1.Focus()
+            If ComboBox1.Text <> "Date" Then TextBox1.Focus()
         End If
     End Sub
 

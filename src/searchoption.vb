@@ -16,14 +16,14 @@ Public Class searchoption
         End If
 
 
-        ' This check also runs after Date is chosen, so its Else moves focus back to TextBox1 for
-        ' every choice except Sex.
+        ' This check also runs after Date is chosen, so its Else moves focus to TextBox1 for every
+        ' choice except Sex and Date.
         If ComboBox1.Text = "Sex" Then
             ComboBox2.Visible = True
             ComboBox2.Focus()
         Else
             ComboBox2.Visible = False
-            TextBox1.Focus()
+            If ComboBox1.Text <> "Date" Then TextBox1.Focus()
         End If
 
     End Sub
