@@ -263,13 +263,13 @@ Public Class search
 
         ' These texts must match ComboBox1's items exactly.
         If ComboBox1.Text = "Report No." Then
-            ' IsNumeric is checked first, so Val reads the whole number rather than stopping at
-            ' the first non-digit.
+            ' IsNumeric is checked first, and CDbl reads the whole number as IsNumeric does,
+            ' thousands separators included.
             If IsNumeric(TextBox1.Text) = False Then
                 MsgBox("Invalid report No.")
                 Exit Sub
             End If
-            st = "SELECT report_master.[reg_no], report_master.[cust_name], report_master.[age], report_master.[sex], report_master.[address], report_master.[contact], report_master.[refferedby], report_master.[r_date],  report_master.[remarks],report_master.[agemonth] FROM report_master where reg_no=" + Val(TextBox1.Text).ToString + " order by reg_no desc"
+            st = "SELECT report_master.[reg_no], report_master.[cust_name], report_master.[age], report_master.[sex], report_master.[address], report_master.[contact], report_master.[refferedby], report_master.[r_date],  report_master.[remarks],report_master.[agemonth] FROM report_master where reg_no=" + CDbl(TextBox1.Text).ToString + " order by reg_no desc"
         ElseIf ComboBox1.Text = "Name" Then
             st = "SELECT report_master.[reg_no], report_master.[cust_name], report_master.[age], report_master.[sex], report_master.[address], report_master.[contact], report_master.[refferedby], report_master.[r_date],  report_master.[remarks],report_master.[agemonth] FROM report_master where cust_name LIKE ? order by reg_no desc"
             ' Appending "%" makes this a prefix match, so "Ra" finds every name starting with
@@ -279,12 +279,12 @@ Public Class search
             If IsNumeric(TextBox1.Text) = False Then
                 MsgBox("Invalid age")
                 Exit Sub
-            ElseIf Val(TextBox1.Text) > 150 Then
+            ElseIf CDbl(TextBox1.Text) > 150 Then
                 MsgBox("Invalid age")
                 Exit Sub
             End If
 
-            st = "SELECT report_master.[reg_no], report_master.[cust_name], report_master.[age], report_master.[sex], report_master.[address], report_master.[contact], report_master.[refferedby], report_master.[r_date],  report_master.[remarks],report_master.[agemonth] FROM report_master where age=" + Val(TextBox1.Text).ToString + " order by reg_no desc"
+            st = "SELECT report_master.[reg_no], report_master.[cust_name], report_master.[age], report_master.[sex], report_master.[address], report_master.[contact], report_master.[refferedby], report_master.[r_date],  report_master.[remarks],report_master.[agemonth] FROM report_master where age=" + CDbl(TextBox1.Text).ToString + " order by reg_no desc"
         ElseIf ComboBox1.Text = "Sex" Then
             ' ComboBox2 is a drop-down list of only these two values, so this catches the empty
             ' choice.

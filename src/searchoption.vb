@@ -38,7 +38,7 @@ Public Class searchoption
                 MsgBox("Invalid report No.")
                 Exit Sub
             End If
-            str = "SELECT report_master.[reg_no], report_master.[cust_name], report_master.[age], report_master.[sex], report_master.[address], report_master.[contact], report_master.[refferedby], report_master.[r_date],  report_master.[remarks] FROM report_master where reg_no=" & Val(TextBox1.Text) & " order by reg_no desc"
+            str = "SELECT report_master.[reg_no], report_master.[cust_name], report_master.[age], report_master.[sex], report_master.[address], report_master.[contact], report_master.[refferedby], report_master.[r_date],  report_master.[remarks] FROM report_master where reg_no=" & CDbl(TextBox1.Text) & " order by reg_no desc"
 
         ElseIf ComboBox1.Text = "Name" Then
             ' Doubling single quotes keeps the typed value inside the SQL string literal, and the
@@ -49,11 +49,11 @@ Public Class searchoption
             If Not IsNumeric(TextBox1.Text) Then
                 MsgBox("Invalid age")
                 Exit Sub
-            ElseIf Val(TextBox1.Text) > 150 Then
+            ElseIf CDbl(TextBox1.Text) > 150 Then
                 MsgBox("Invalid age")
                 Exit Sub
             End If
-            str = "SELECT report_master.[reg_no], report_master.[cust_name], report_master.[age], report_master.[sex], report_master.[address], report_master.[contact], report_master.[refferedby], report_master.[r_date],  report_master.[remarks] FROM report_master where age=" & Val(TextBox1.Text) & " order by reg_no desc"
+            str = "SELECT report_master.[reg_no], report_master.[cust_name], report_master.[age], report_master.[sex], report_master.[address], report_master.[contact], report_master.[refferedby], report_master.[r_date],  report_master.[remarks] FROM report_master where age=" & CDbl(TextBox1.Text) & " order by reg_no desc"
         ElseIf ComboBox1.Text = "Sex" Then
             ' Only the two listed items get through, so the value goes into the query without
             ' quote doubling.
