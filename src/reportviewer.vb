@@ -16,9 +16,8 @@ Public Class reportviewer
             str = "provider=microsoft.jet.oledb.4.0;data source=" & Application.StartupPath & "\labdatabase.mdb; jet oledb:database password='YOUR_DB_PASSWORD';"
             con = New OleDbConnection(str)
             con.Open()
-            str = qry
             Dim ds As New DataSet
-            Dim da As New OleDbDataAdapter(str, con)
+            Dim da As New OleDbDataAdapter(qry, con)
             da.Fill(ds, "cust")
             ' Only the first table is bound, which is the "cust" table filled just above.
             Rpt.SetDataSource(ds.Tables(0))
@@ -28,14 +27,6 @@ Public Class reportviewer
             End With
 
             Dim t As CrystalDecisions.CrystalReports.Engine.TextObject
-            Dim t1 As CrystalDecisions.CrystalReports.Engine.TextObject
-            Dim t2 As CrystalDecisions.CrystalReports.Engine.TextObject
-            Dim t3 As CrystalDecisions.CrystalReports.Engine.TextObject
-            Dim t4 As CrystalDecisions.CrystalReports.Engine.TextObject
-            Dim t5 As CrystalDecisions.CrystalReports.Engine.TextObject
-            Dim t6 As CrystalDecisions.CrystalReports.Engine.TextObject
-            Dim t7 As CrystalDecisions.CrystalReports.Engine.TextObject
-            Dim t8 As CrystalDecisions.CrystalReports.Engine.TextObject
 
             ' Only the row with ID 1 supplies the letterhead. If no such row exists, the text
             ' objects keep their design-time text.
@@ -45,33 +36,33 @@ Public Class reportviewer
             If dr.Read Then
                 ' A missing or non-text object with this name raises an exception that reaches the
                 ' catch below, and the form is then not shown.
-                t1 = Rpt.ReportDefinition.ReportObjects("txtname")
+                t = Rpt.ReportDefinition.ReportObjects("txtname")
                 ' A null column gives an empty string through DBNull.ToString.
-                t1.Text = dr.Item("Company_name").ToString()
+                t.Text = dr.Item("Company_name").ToString()
 
                 t = Rpt.ReportDefinition.ReportObjects("txtaddress")
                 t.Text = dr.Item("company_address").ToString
 
-                t4 = Rpt.ReportDefinition.ReportObjects("txtphone")
-                t4.Text = dr.Item("company_phone").ToString()
+                t = Rpt.ReportDefinition.ReportObjects("txtphone")
+                t.Text = dr.Item("company_phone").ToString()
 
-                t8 = Rpt.ReportDefinition.ReportObjects("txttag")
-                t8.Text = dr.Item("Company_tag").ToString()
+                t = Rpt.ReportDefinition.ReportObjects("txttag")
+                t.Text = dr.Item("Company_tag").ToString()
 
-                t2 = Rpt.ReportDefinition.ReportObjects("txtdoc")
-                t2.Text = dr.Item("Company_doc").ToString
+                t = Rpt.ReportDefinition.ReportObjects("txtdoc")
+                t.Text = dr.Item("Company_doc").ToString
 
-                t5 = Rpt.ReportDefinition.ReportObjects("txtqual1")
-                t5.Text = dr.Item("company_qual1").ToString
+                t = Rpt.ReportDefinition.ReportObjects("txtqual1")
+                t.Text = dr.Item("company_qual1").ToString
 
-                t6 = Rpt.ReportDefinition.ReportObjects("txtqual2")
-                t6.Text = dr.Item("company_qual2").ToString
+                t = Rpt.ReportDefinition.ReportObjects("txtqual2")
+                t.Text = dr.Item("company_qual2").ToString
 
-                t7 = Rpt.ReportDefinition.ReportObjects("txtphone1")
-                t7.Text = dr.Item("company_phone1").ToString
+                t = Rpt.ReportDefinition.ReportObjects("txtphone1")
+                t.Text = dr.Item("company_phone1").ToString
 
-                t3 = Rpt.ReportDefinition.ReportObjects("txtcontact")
-                t3.Text = dr.Item("company_phone_name").ToString
+                t = Rpt.ReportDefinition.ReportObjects("txtcontact")
+                t.Text = dr.Item("company_phone_name").ToString
             End If
             Me.Show()
             ' The message box is modal, so Focus runs only after it is dismissed and brings the

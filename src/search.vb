@@ -10,7 +10,6 @@ Public Class search
     Public cmd As OleDbCommand
     Public dr As OleDbDataReader
     Private hti As DataGridView.HitTestInfo
-    Public a As String
 
     ''' <summary>
     ''' Leaving the form closes it, so each visit builds a new form and reloads from the database.
@@ -92,8 +91,8 @@ Public Class search
     ''' order.
     ''' </summary>
     Sub fill_report(ByVal str As String)
-        Dim i, k As Integer
-        Dim t, z, m, p As String
+        Dim i As Integer
+        Dim p As String
         DataGridView2.Rows.Clear()
         cmd = New OleDbCommand(str, con)
         dr = cmd.ExecuteReader
@@ -105,9 +104,6 @@ Public Class search
         cmd = New OleDbCommand(str, con)
         dr = cmd.ExecuteReader
         While dr.Read
-            t = dr.Item(1).ToString
-            z = dr.Item(2).ToString
-            m = dr.Item(3).ToString
             ' The category is written only on the first row of each run of equal cat_name values.
             ' This relies on the query's "order by cd_id,cat_order" keeping each category's rows
             ' together.
@@ -116,9 +112,9 @@ Public Class search
                 p = dr.Item(0).ToString
             End If
 
-            DataGridView2.Item(1, i).Value = t
-            DataGridView2.Item(2, i).Value = z
-            DataGridView2.Item(3, i).Value = m
+            DataGridView2.Item(1, i).Value = dr.Item(1).ToString
+            DataGridView2.Item(2, i).Value = dr.Item(2).ToString
+            DataGridView2.Item(3, i).Value = dr.Item(3).ToString
             i = i + 1
         End While
         dr.Close()
@@ -132,8 +128,6 @@ Public Class search
             Exit Sub
         End If
 
-        Dim asp As Object = DataGridView1.CurrentRow.Index
-        If asp.ToString = "" Then Exit Sub
 
         ' Val turns the cell text into a number before it goes into the SQL, so "12" becomes 12
         ' and non-numeric text becomes 0.
@@ -194,14 +188,11 @@ Public Class search
     ''' </summary>
     Private Sub btndelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btndelete.Click
         If DataGridView1.Rows.Count = 0 Then Exit Sub
-        Dim asp As Object = DataGridView1.CurrentRow.Index
-        If asp.ToString = "" Then Exit Sub
         If MessageBox.Show("Are you sure you want to delete Report", "Warning", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Yes Then
 
             Dim st As String = "delete from report_master where reg_no=" + Val(DataGridView1.Item(0, DataGridView1.CurrentRow.Index).Value).ToString
             cmd = New OleDbCommand(st, con)
-            Dim k As Integer = cmd.ExecuteNonQuery()
-            If k = 1 Then
+            If cmd.ExecuteNonQuery() = 1 Then
             Else
                 MsgBox("Error while deletion. Contact administrator.")
                 Exit Sub
@@ -233,8 +224,6 @@ Public Class search
 
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
         If DataGridView1.Rows.Count = 0 Then Exit Sub
-        Dim asp As Object = DataGridView1.CurrentRow.Index
-        If asp.ToString = "" Then Exit Sub
         ' The master and detail rows are joined through the WHERE clause, so a report with no
         ' detail rows yields no rows here.
         Dim st As String = "SELECT report_master.[reg_no],report_detail.[reg_no], report_master.[cust_name], report_master.[age], report_master.[sex], report_master.[address], report_master.[contact], report_master.[refferedby], report_master.[r_date], report_master.[remarks],report_detail.[cat_name], report_detail.[cd_id], report_detail.[test], report_detail.[reading], report_detail.[nr], report_detail.[cat_order],report_master.[agemonth]  FROM report_master,report_detail where report_master.reg_no=" + Val(DataGridView1.Item(0, DataGridView1.CurrentRow.Index).Value).ToString + " and report_master.reg_no=report_detail.reg_no  order by cat_order,rp_id"
@@ -246,8 +235,6 @@ Public Class search
     Private Sub btnedit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnedit.Click
 
         If DataGridView1.Rows.Count = 0 Then Exit Sub
-        Dim asp As Object = DataGridView1.CurrentRow.Index
-        If asp.ToString = "" Then Exit Sub
 
         Dim st As String = "SELECT report_master.[reg_no], report_master.[cust_name], report_master.[age], report_master.[sex], report_master.[address], report_master.[contact], report_master.[refferedby], report_master.[r_date], report_master.[remarks],report_master.[agemonth] FROM(report_master) where reg_no=" + Val(DataGridView1.Item(0, DataGridView1.CurrentRow.Index).Value).ToString
         Dim mek As New editform

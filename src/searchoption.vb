@@ -1,7 +1,6 @@
 Imports System.Data.OleDb
 
 Public Class searchoption
-    Dim str As String
 
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
 
