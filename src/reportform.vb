@@ -91,13 +91,13 @@ Public Class reportform
         ' Show from temp table if the current row is being edited and not saved earlier or row is not saved into main 
         s = "select count(*) from temp_detail where reg_no=" & Val(lblregno.Text) & " and cat_name=?"
         cmd = New OleDbCommand(s, con)
-        cmd.Parameters.AddWithValue("?", Convert.ToString(ListBox1.Items.Item(ListBox1.SelectedIndex)))
+        cmd.Parameters.AddWithValue("?", ListBox1.Items.Item(ListBox1.SelectedIndex))
         ' Results already typed for this category and report are in temp_detail, so they are shown
         ' instead of the blank test list.
         If cmd.ExecuteScalar > 0 Then
             s = "select test,reading,nr,cd_id from temp_detail where cat_name=? and reg_no=" & Val(lblregno.Text) & ""
             cmd = New OleDbCommand(s, con)
-            cmd.Parameters.AddWithValue("?", Convert.ToString(ListBox1.Items.Item(ListBox1.SelectedIndex)))
+            cmd.Parameters.AddWithValue("?", ListBox1.Items.Item(ListBox1.SelectedIndex))
             ' The first pass only counts rows so the grid has them before the second pass writes
             ' cells by index i.
             dr = cmd.ExecuteReader
@@ -106,7 +106,7 @@ Public Class reportform
             Loop
             dr.Close()
             cmd = New OleDbCommand(s, con)
-            cmd.Parameters.AddWithValue("?", Convert.ToString(ListBox1.Items.Item(ListBox1.SelectedIndex)))
+            cmd.Parameters.AddWithValue("?", ListBox1.Items.Item(ListBox1.SelectedIndex))
             dr = cmd.ExecuteReader
             Do While dr.Read
                 Me.DataGridView1.Item(0, i).Value = dr(0).ToString
@@ -124,14 +124,14 @@ Public Class reportform
             ' Show from main child table[category_detail] in case the current row has already been saved in report_detail
             s = "select test,nr,cd_id from category_details where cat_name=?"
             cmd = New OleDbCommand(s, con)
-            cmd.Parameters.AddWithValue("?", Convert.ToString(ListBox1.Items.Item(ListBox1.SelectedIndex)))
+            cmd.Parameters.AddWithValue("?", ListBox1.Items.Item(ListBox1.SelectedIndex))
             dr = cmd.ExecuteReader
             Do While dr.Read
                 Me.DataGridView1.Rows.Add()
             Loop
             dr.Close()
             cmd = New OleDbCommand(s, con)
-            cmd.Parameters.AddWithValue("?", Convert.ToString(ListBox1.Items.Item(ListBox1.SelectedIndex)))
+            cmd.Parameters.AddWithValue("?", ListBox1.Items.Item(ListBox1.SelectedIndex))
             dr = cmd.ExecuteReader
             Do While dr.Read
                 Me.DataGridView1.Item(0, i).Value = dr(0).ToString
@@ -160,7 +160,7 @@ Public Class reportform
         Dim flag As Boolean = False
         s = "delete from temp_detail where cat_name=? and reg_no=" & Val(Me.lblregno.Text)
         cmd = New OleDbCommand(s, con)
-        cmd.Parameters.AddWithValue("?", Convert.ToString(Me.ListBox1.Items.Item(lid)))
+        cmd.Parameters.AddWithValue("?", Me.ListBox1.Items.Item(lid))
         cmd.ExecuteNonQuery()
         ' The local flag records whether any result was entered; Me.flag is the form-level "grid
         ' needs saving" marker.
@@ -178,13 +178,13 @@ Public Class reportform
         Do While DataGridView1.Rows.Count >= 1
             s = "select cat_order from category_details where cat_name=?"
             cmd = New OleDbCommand(s, con)
-            cmd.Parameters.AddWithValue("?", Convert.ToString(Me.ListBox1.Items.Item(lid)))
+            cmd.Parameters.AddWithValue("?", Me.ListBox1.Items.Item(lid))
             dr = cmd.ExecuteReader
             If dr.Read Then Init = Val(dr(0).ToString)
             dr.Close()
             s = "insert into temp_detail(reg_no,cat_name,test,reading,nr,cat_order,cd_id) values(" & Val(lblregno.Text) & ",?,?,?,?," & Init & "," & Val(Me.DataGridView1.Item(3, 0).Value) & ")"
             cmd = New OleDbCommand(s, con)
-            cmd.Parameters.AddWithValue("?", Convert.ToString(Me.ListBox1.Items.Item(lid)))
+            cmd.Parameters.AddWithValue("?", Me.ListBox1.Items.Item(lid))
             cmd.Parameters.AddWithValue("?", Convert.ToString(Me.DataGridView1.Item(0, 0).Value))
             cmd.Parameters.AddWithValue("?", Convert.ToString(Me.DataGridView1.Item(1, 0).Value))
             cmd.Parameters.AddWithValue("?", Convert.ToString(Me.DataGridView1.Item(2, 0).Value))
