@@ -190,7 +190,7 @@ Public Class editform
     ''' that category are deleted first.
     ''' </summary>
     Private Sub okwork()
-        Dim c As Long
+        Dim cat_order As Long
         Dim i As Integer
         Dim reading As String
         Dim test As Boolean = False
@@ -220,14 +220,14 @@ Public Class editform
                 cmd = New OleDbCommand(qry, con)
                 cmd.Parameters.AddWithValue("@cat_name", ListBox1.Items(lid))
                 dr = cmd.ExecuteReader()
-                ' If the category has no row here, c keeps its earlier value, which starts at 0.
+                ' If the category has no row here, cat_order keeps its earlier value, at first 0.
                 If (dr.Read) Then
 
 
-                    c = Val(dr(0).ToString())
+                    cat_order = Val(dr(0).ToString())
                 End If
                 dr.Close()
-                qry = "insert into temp_detail(reg_no,cat_name,test,reading,nr,cat_order,cd_id) values(" & Val(lblregno.Text) & ",?,?,?,?," & c & "," & Val(DataGridView1.Item(3, 0).Value) & ")"
+                qry = "insert into temp_detail(reg_no,cat_name,test,reading,nr,cat_order,cd_id) values(" & Val(lblregno.Text) & ",?,?,?,?," & cat_order & "," & Val(DataGridView1.Item(3, 0).Value) & ")"
                 cmd = New OleDbCommand(qry, con)
                 cmd.Parameters.AddWithValue("@cat_name", ListBox1.Items(lid))
                 cmd.Parameters.AddWithValue("@test", Convert.ToString(DataGridView1.Item(0, 0).Value))
@@ -288,9 +288,9 @@ Public Class editform
 
     End Sub
     Private Sub btnclear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnclear.Click
-        Dim t As New search
-        t.MdiParent = parent1
-        t.Show()
+        Dim sform As New search
+        sform.MdiParent = parent1
+        sform.Show()
         Me.Close()
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

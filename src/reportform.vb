@@ -154,7 +154,7 @@ Public Class reportform
     ''' inserted.
     ''' </summary>
     Private Sub okwork()
-        Dim Init As Long
+        Dim cat_order As Long
         Dim s As String
         Dim i As Integer
         Dim flag As Boolean = False
@@ -180,9 +180,9 @@ Public Class reportform
             cmd = New OleDbCommand(s, con)
             cmd.Parameters.AddWithValue("?", Me.ListBox1.Items.Item(lid))
             dr = cmd.ExecuteReader
-            If dr.Read Then Init = Val(dr(0).ToString)
+            If dr.Read Then cat_order = Val(dr(0).ToString)
             dr.Close()
-            s = "insert into temp_detail(reg_no,cat_name,test,reading,nr,cat_order,cd_id) values(" & Val(lblregno.Text) & ",?,?,?,?," & Init & "," & Val(Me.DataGridView1.Item(3, 0).Value) & ")"
+            s = "insert into temp_detail(reg_no,cat_name,test,reading,nr,cat_order,cd_id) values(" & Val(lblregno.Text) & ",?,?,?,?," & cat_order & "," & Val(Me.DataGridView1.Item(3, 0).Value) & ")"
             cmd = New OleDbCommand(s, con)
             cmd.Parameters.AddWithValue("?", Me.ListBox1.Items.Item(lid))
             cmd.Parameters.AddWithValue("?", Convert.ToString(Me.DataGridView1.Item(0, 0).Value))
@@ -267,7 +267,7 @@ Public Class reportform
     End Sub
 
     Private Sub btnclear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnclear.Click
-        Dim m As search
+        Dim sform As search
         ' The first press clears the form and relabels the button; a second press closes it,
         ' reopening the search form when f is set.
         If Me.btnclear.Text = "CANCEL" Then
@@ -275,9 +275,9 @@ Public Class reportform
             Me.btnclear.Text = "CLOSE"
         ElseIf Me.btnclear.Text = "CLOSE" Then
             If f Then
-                m = New search()
-                m.MdiParent = parent1
-                m.Show()
+                sform = New search()
+                sform.MdiParent = parent1
+                sform.Show()
             End If
             Me.Close()
         End If

@@ -27,8 +27,8 @@ Public Class search
 
         ' Any failure while opening or loading is shown, and the grid keeps what was loaded.
         Try
-            Dim server As String = "provider=microsoft.jet.oledb.4.0;data source=" + Application.StartupPath + "\labdatabase.mdb; jet oledb:database password='DB_PASSWORD_PLACEHOLDER';"
-            con = New OleDbConnection(server)
+            Dim constr As String = "provider=microsoft.jet.oledb.4.0;data source=" + Application.StartupPath + "\labdatabase.mdb; jet oledb:database password='DB_PASSWORD_PLACEHOLDER';"
+            con = New OleDbConnection(constr)
             con.Open()
             Dim st As String = "SELECT report_master.[reg_no], report_master.[cust_name], report_master.[age], report_master.[sex], report_master.[address], report_master.[contact], report_master.[refferedby], report_master.[r_date],  report_master.[remarks],report_master.[agemonth] FROM report_master order by reg_no desc"
             fill_patent(st)
@@ -92,7 +92,7 @@ Public Class search
     ''' </summary>
     Sub fill_report(ByVal str As String)
         Dim i As Integer
-        Dim p As String
+        Dim last_cat As String
         DataGridView2.Rows.Clear()
         cmd = New OleDbCommand(str, con)
         dr = cmd.ExecuteReader
@@ -107,9 +107,9 @@ Public Class search
             ' The category is written only on the first row of each run of equal cat_name values.
             ' This relies on the query's "order by cd_id,cat_order" keeping each category's rows
             ' together.
-            If p <> dr.Item(0).ToString Then
+            If last_cat <> dr.Item(0).ToString Then
                 DataGridView2.Item(0, i).Value = dr.Item(0).ToString
-                p = dr.Item(0).ToString
+                last_cat = dr.Item(0).ToString
             End If
 
             DataGridView2.Item(1, i).Value = dr.Item(1).ToString
@@ -132,8 +132,8 @@ Public Class search
         ' Val turns the cell text into a number before it goes into the SQL, so "12" becomes 12
         ' and non-numeric text becomes 0.
         Dim st As String = "SELECT report_master.[reg_no], report_master.[cust_name], report_master.[age], report_master.[sex], report_master.[address], report_master.[contact], report_master.[refferedby], report_master.[r_date], report_master.[remarks],report_master.[agemonth] FROM(report_master) where reg_no=" + Val(DataGridView1.Item(0, DataGridView1.CurrentRow.Index).Value).ToString
-        Dim mek As New editform
-        With mek
+        Dim eform As New editform
+        With eform
             ' Unlike btnedit, this path sets f before filldetail.
             .MdiParent = parent1
             .f = True
@@ -237,8 +237,8 @@ Public Class search
         If DataGridView1.Rows.Count = 0 Then Exit Sub
 
         Dim st As String = "SELECT report_master.[reg_no], report_master.[cust_name], report_master.[age], report_master.[sex], report_master.[address], report_master.[contact], report_master.[refferedby], report_master.[r_date], report_master.[remarks],report_master.[agemonth] FROM(report_master) where reg_no=" + Val(DataGridView1.Item(0, DataGridView1.CurrentRow.Index).Value).ToString
-        Dim mek As New editform
-        With mek
+        Dim eform As New editform
+        With eform
             .MdiParent = parent1
             .filldetail(st)
         End With
