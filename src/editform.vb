@@ -79,7 +79,6 @@ Public Class editform
         ElseIf ListBox1.Items.Count = 0 Then
             MsgBox("No Test configuration found. Can't update paitent without test configuration")
             SplitContainer2.Panel2.Enabled = False
-        Else
         End If
     End Sub
     Private Sub fill_temp()
@@ -278,11 +277,7 @@ Public Class editform
         cmd.ExecuteNonQuery()
         qry = "INSERT INTO report_detail ( reg_no, cat_name,cd_id, test, reading, nr,cat_order) SELECT reg_no, cat_name,cd_id, test, reading, nr,cat_order FROM(temp_detail) WHERE reading<>''"
         cmd = New OleDbCommand(qry, con)
-        If cmd.ExecuteNonQuery() = 1 Then
-
-        Else
-
-        End If
+        cmd.ExecuteNonQuery()
         MsgBox("Report saved successfully")
         Me.Close()
 
@@ -322,11 +317,7 @@ Public Class editform
         cmd.ExecuteNonQuery()
         qry = "INSERT INTO report_detail ( reg_no, cat_name,cd_id, test, reading, nr,cat_order) SELECT reg_no, cat_name,cd_id, test, reading, nr,cat_order FROM(temp_detail) WHERE reading<>''"
         cmd = New OleDbCommand(qry, con)
-        If cmd.ExecuteNonQuery() = 1 Then
-
-        Else
-
-        End If
+        cmd.ExecuteNonQuery()
         ' The inner join returns no rows for a patient with no saved readings. Rows are ordered by
         ' category order and then by rp_id.
         qry = "SELECT report_master.[reg_no],report_detail.[reg_no], report_master.[cust_name], report_master.[age], report_master.[sex], report_master.[address], report_master.[contact], report_master.[refferedby], report_master.[r_date], report_master.[remarks],report_detail.[cat_name], report_detail.[cd_id], report_detail.[test], report_detail.[reading], report_detail.[nr], report_detail.[cat_order],report_master.[agemonth] FROM report_master,report_detail where report_master.reg_no=" & Val(lblregno.Text) & " and report_master.reg_no=report_detail.reg_no  order by cat_order,rp_id"

@@ -244,9 +244,7 @@ Public Class reportform
         t = "INSERT INTO report_detail ( reg_no, cat_name,cd_id, test, reading, nr,cat_order) SELECT reg_no, cat_name,cd_id, test, reading, nr,cat_order FROM(temp_detail) WHERE reading<>''"
 
         cmd = New OleDbCommand(t, con)
-        If cmd.ExecuteNonQuery() = 1 Then
-        Else
-        End If
+        cmd.ExecuteNonQuery()
         MsgBox("Report saved successfully")
         ' clearall calls bindsource, which assigns the next registration number and empties
         ' temp_detail.
@@ -313,9 +311,7 @@ Public Class reportform
                 t = "INSERT INTO report_detail ( reg_no, cat_name,cd_id, test, reading, nr,cat_order) SELECT reg_no, cat_name,cd_id, test, reading, nr,cat_order FROM(temp_detail) WHERE reading<>''"
 
                 cmd = New OleDbCommand(t, con)
-                If cmd.ExecuteNonQuery() = 1 Then
-                Else
-                End If
+                cmd.ExecuteNonQuery()
                 ' The print query is built after both inserts so it joins the rows just saved,
                 ' ordered by category order and then by rp_id.
                 t = "SELECT report_master.[reg_no],report_detail.[reg_no], report_master.[cust_name], report_master.[age], report_master.[sex], report_master.[address], report_master.[contact], report_master.[refferedby], report_master.[r_date], report_master.[remarks],report_detail.[cat_name], report_detail.[cd_id], report_detail.[test], report_detail.[reading], report_detail.[nr], report_detail.[cat_order], report_master.[agemonth] FROM report_master,report_detail where report_master.reg_no=" & Val(Me.lblregno.Text) & " and report_master.reg_no=report_detail.reg_no  order by cat_order,rp_id"
